@@ -72,4 +72,15 @@ namespace JetIOSDK
         [MarshalAs(UnmanagedType.ByValArray, SizeConst = 3)]
         public Byte[] dummy;
     }
+
+    /// <summary>
+    /// The analog-output config block: bytes 0 to 3 the output range of each channel, 4 to 7 the
+    /// slew rate of each channel, 8 to 12 the rest.
+    /// </summary>
+    [StructLayout(LayoutKind.Sequential, Pack = 1)]
+    public struct I6520_PARAM
+    {
+        [MarshalAs(UnmanagedType.ByValArray, SizeConst = 13)]
+        public byte[] byParam;
+    }
 }
