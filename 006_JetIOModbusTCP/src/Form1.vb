@@ -93,12 +93,11 @@ Friend Class Form1
         ElseIf txtCmd.SelectedIndex = 1 Then
             nRet = SYS_ReadDiscreteModuleValues(Handle_Renamed, 1, nOffset, byValue, 1, 1)
         ElseIf txtCmd.SelectedIndex = 2 Then
-            ' Index 2 is "03 HOLDING REGISTER" but passes type 4, and index 3 passes type 3. These
-            ' codes do not follow the list order, so keep each code paired with its item text if
-            ' the list changes.
-            nRet = SYS_ReadModuleValues(Handle_Renamed, 4, nOffset, wValue, 1, 1)
-        Else
+            ' Index 2 is "03 HOLDING REGISTER" and passes type 3. Index 3 is "04 INPUT REGISTER"
+            ' and passes type 4. Keep each code paired with its item text if the list changes.
             nRet = SYS_ReadModuleValues(Handle_Renamed, 3, nOffset, wValue, 1, 1)
+        Else
+            nRet = SYS_ReadModuleValues(Handle_Renamed, 4, nOffset, wValue, 1, 1)
         End If
         ' Coil and input status reads fill only byValue, so the byte is copied into wValue and one
         ' display path serves all four types.
