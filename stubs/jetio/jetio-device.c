@@ -3,7 +3,8 @@
  * A Modbus/TCP server on 127.0.0.1, through libmodbus, holding one module's registers; the
  * register map is in jetio.h. Its inputs come from its command line and its standard input:
  *   jetio-device port=5020 name=JetIO6512 fw=1.00 range=0x23 status=0x0f ai0=21 ai1=-5 cjc=25 di=0x21
- * A line such as "ai0=30" or "di=0x3fff" on standard input changes an input while it runs.
+ * A line such as "ai0=30" or "di=0x3fff" on standard input changes an input while it runs,
+ * answered by "ok" or "bad setting".
  * AI and CJC values are whole numbers (signed 16-bit); di is the DI0-DI13 bit pattern.
  */
 #include "jetio.h"
@@ -114,8 +115,8 @@ int main(int argc, char **argv)
                     continue;
                 }
                 line[strcspn(line, "\r\n")] = 0;
-                if (line[0] && apply(line) != 0)
-                    fprintf(stderr, "jetio-device: bad setting %s\n", line);
+                puts(apply(line) == 0 ? "ok" : "bad setting");
+                fflush(stdout);
             } else if (fd == server) {
                 int client = modbus_tcp_accept(ctx, &server);
                 if (client != -1) {
