@@ -3,7 +3,7 @@
 
 int AI_GetAI(int hSession, unsigned char byChId, double *pdblAI)
 {
-    return byChId < AI_COUNT ? jetio_get_value(hSession, IR_AI + byChId, pdblAI) : JETIO_ERR_PARAM;
+    return jetio_get_ai(hSession, byChId, pdblAI);
 }
 
 int AI_GetChannelStatus(int hSession, unsigned char *pbyStatus)

@@ -3,7 +3,7 @@
 
 int RTD_GetAI(int hSession, unsigned char byChId, double *pdblAI)
 {
-    return byChId < AI_COUNT ? jetio_get_value(hSession, IR_AI + byChId, pdblAI) : JETIO_ERR_PARAM;
+    return jetio_get_ai(hSession, byChId, pdblAI);
 }
 
 int RTD_GetChannelStatus(int hSession, unsigned char *pbyStatus)

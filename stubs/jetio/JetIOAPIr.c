@@ -58,6 +58,11 @@ int jetio_get_value(int hSession, int addr, double *pdblValue)
     return rc;
 }
 
+int jetio_get_ai(int hSession, unsigned char byChId, double *pdblAI)
+{
+    return byChId < AI_COUNT ? jetio_get_value(hSession, IR_AI + byChId, pdblAI) : JETIO_ERR_PARAM;
+}
+
 int jetio_get_byte(int hSession, int addr, unsigned char *pbyValue)
 {
     uint16_t reg;
@@ -70,11 +75,9 @@ int jetio_get_byte(int hSession, int addr, unsigned char *pbyValue)
 int jetio_set_status(int hSession, unsigned char byChId, unsigned char byStatus)
 {
     uint16_t status;
-    int rc = jetio_read_holding(hSession, HR_STATUS, 1, &status);
+    int rc = byChId < AI_COUNT ? jetio_read_holding(hSession, HR_STATUS, 1, &status) : JETIO_ERR_PARAM;
     if (rc)
         return rc;
-    if (byChId >= AI_COUNT)
-        return JETIO_ERR_PARAM;
     status = byStatus ? status | 1u << byChId : status & ~(1u << byChId);
     return jetio_write_holding(hSession, HR_STATUS, 1, &status);
 }

@@ -58,7 +58,10 @@ int jetio_read_holding(int hSession, int addr, int count, uint16_t *regs);
 int jetio_read_input(int hSession, int addr, int count, uint16_t *regs);
 int jetio_write_holding(int hSession, int addr, int count, const uint16_t *regs);
 int jetio_get_value(int hSession, int addr, double *pdblValue);
+int jetio_get_ai(int hSession, unsigned char byChId, double *pdblAI);
 int jetio_get_byte(int hSession, int addr, unsigned char *pbyValue);
 int jetio_set_status(int hSession, unsigned char byChId, unsigned char byStatus);
+int SYS_ReadDiscreteModuleValues(int hSession, unsigned char byType, int nAddr, uint8_t *pcbData, int cbSize, int bitCount);
+int SYS_WriteDiscreteModuleValues(int hSession, int nAddr, const uint8_t *pcbData, int cbSize, int bitCount, int bBroadcast);
 
 #endif
