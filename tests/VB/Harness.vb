@@ -118,6 +118,11 @@ Friend Module Ui
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Whether the form's module session is gone: releasing its handle again fails.</summary>
+    Public Function Released(ByVal form As Form) As Boolean
+        Return Modbus.SYS_Release(CInt(Field(form, "mHandle"))) <> 0
+    End Function
+
     Public Function Field(ByVal target As Object, ByVal name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function

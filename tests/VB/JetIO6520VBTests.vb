@@ -108,15 +108,13 @@ Public Class JetIO6520VBTests
                        Dim enabled As Byte, timer As Double
                        SYS_GetWatchDogConfig(dev.Handle(), enabled, timer)
                        Assert.Equal(1.5, timer)
-                       Dim handle As Integer = CInt(Ui.Field(form, "mHandle"))
                        form.cmdClose.PerformClick()
                        Assert.True(form.cmdOpen.Enabled)
                        Assert.False(form.cmdClose.Enabled OrElse form.cmdSetAO0.Enabled OrElse form.Timer1.Enabled)
-                       Assert.NotEqual(0, SYS_Release(handle))
+                       Assert.True(Ui.Released(form))
                        form.cmdOpen.PerformClick()
-                       handle = CInt(Ui.Field(form, "mHandle"))
                        form.Close()
-                       Assert.NotEqual(0, SYS_Release(handle))
+                       Assert.True(Ui.Released(form))
                    End Sub)
         End Using
     End Sub

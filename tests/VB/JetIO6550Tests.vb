@@ -77,15 +77,13 @@ Public Class JetIO6550Tests
                                                       Assert.Equal({1.0, 4.0}, {CDbl(enabled), timer})
                                                       form.chkWatchDog.CheckState = CheckState.Unchecked
                                                       Assert.Equal(0S, dev.Holding(0))
-                                                      Dim handle As Integer = CInt(Ui.Field(form, "mHandle"))
                                                       form.cmdClose.PerformClick()
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       Assert.False(form.cmdClose.Enabled OrElse form.CheckDO0.Enabled OrElse form.TimerDI.Enabled)
-                                                      Assert.NotEqual(0, SYS_Release(handle))
+                                                      Assert.True(Ui.Released(form))
                                                       form.cmdOpen.PerformClick()
-                                                      handle = CInt(Ui.Field(form, "mHandle"))
                                                       form.Close()
-                                                      Assert.NotEqual(0, SYS_Release(handle))
+                                                      Assert.True(Ui.Released(form))
                                                       form = New DIODialog()
                                                       form.Show()
                                                       form.txtID.Text = " "
