@@ -22,7 +22,7 @@ Module JetIO6512API
     Public Declare Function RTD_GetAlarmInfo Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByRef pAlarmInfo As I6512_ALARM_INFO) As Int32
     Public Declare Function RTD_SetAlarmInfo Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByRef pAlarmInfo As I6512_ALARM_INFO) As Int32
 
-    Public Declare Function RTD_SetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByVal dblHiVal As Double, ByVal dblLoVal As Object, ByVal byLimitsMask As Byte) As Int32
+    Public Declare Function RTD_SetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByVal dblHiVal As Double, ByVal dblLoVal As Double, ByVal byLimitsMask As Byte) As Int32
     Public Declare Function RTD_GetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByRef pdblHiVal As Double, ByRef byrefpdblLoVal As Double) As Int32
 
     Public Declare Function RTD_SetSnmpTrapCount Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byCount As Byte) As Int32
@@ -30,8 +30,8 @@ Module JetIO6512API
     ''' <summary>
     ''' With no Ansi, Unicode or Auto modifier, Declare passes these strings as ANSI text.
     ''' </summary>
-    Public Declare Function RTD_SetSnmpTrapIP Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByRef lpszIP As String) As Int32
-    Public Declare Function RTD_GetSnmpTrapIP Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByRef lpszIP As String) As Int32
+    Public Declare Function RTD_SetSnmpTrapIP Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByVal lpszIP As String) As Int32
+    Public Declare Function RTD_GetSnmpTrapIP Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByVal lpszIP As String) As Int32
     Public Declare Function RTD_ResetSnmpTrap Lib "JetIO6512r.dll" (ByVal hSession As Int32) As Int32
 
     Public Declare Function RTD_GetInputRange Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByRef pbyIR As Byte) As Int32

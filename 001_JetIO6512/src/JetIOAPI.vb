@@ -12,7 +12,7 @@ Module JetIOAPI
 
     Public Structure JETIO_PASSWORD
         Public bEnabled As Byte
-        <VBFixedArray(7)> Public szPasswd() As Byte
+        <VBFixedArray(7), MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public szPasswd() As Byte
         ''' <summary>
         ''' Structures start with szPasswd as Nothing, so call Initialize before use. ReDim to 7
         ''' gives 8 bytes, indices 0 to 7.

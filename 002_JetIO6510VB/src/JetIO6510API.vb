@@ -64,7 +64,7 @@ Module JetIO6510API
     '   byChId - [in] Input channel
     '   lpszIP - [in] SNMP trap IP address
     ' ======================================================================
-    Public Declare Function AI_SetSnmpTrapIP Lib "JetIO6510r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByRef lpszIP As String) As Integer
+    Public Declare Function AI_SetSnmpTrapIP Lib "JetIO6510r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String) As Integer
 
     ' ======================================================================
     ' AI_GetSnmpTrapIP - Gets a specific IP address in the SNMP trap
@@ -74,7 +74,7 @@ Module JetIO6510API
     '   byChId - [in] Input channel
     '   lpszIP - [in] SNMP trap IP address
     ' ======================================================================
-    Public Declare Function AI_GetSnmpTrapIP Lib "JetIO6510r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByRef lpszIP As String) As Integer
+    Public Declare Function AI_GetSnmpTrapIP Lib "JetIO6510r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String) As Integer
     ' ======================================================================
     ' AI_ResetSnmpTrap - Resets the start address and count of the SNMP trap
     ' ======================================================================

@@ -24,7 +24,7 @@ Module JetIOAPI
         ''' The attribute records the size but does not allocate anything, so szPasswd is
         ''' Nothing until Initialize runs.
         ''' </summary>
-        <VBFixedArray(7)> Public szPasswd() As Byte
+        <VBFixedArray(7), MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public szPasswd() As Byte
 
         ''' <summary>
         ''' A Structure cannot declare its own parameterless constructor or initialize an array

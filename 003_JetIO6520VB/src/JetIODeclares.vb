@@ -17,8 +17,8 @@ Module 	JetIO6520API
 	Public Declare Function AO_SetPowerOnValue Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byChId As Byte) As Integer
 	Public Declare Function AO_SetSnmpTrapCount Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byCount As Byte) As Integer
 	Public Declare Function AO_GetSnmpTrapCount Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByRef pbyCount As Byte) As Integer
-	Public Declare Function AO_SetSnmpTrapIP Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byChId As Byte, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef lpszIP As String) As Integer
-	Public Declare Function AO_GetSnmpTrapIP Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byChId As Byte, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef lpszIP As String) As Integer
+	Public Declare Function AO_SetSnmpTrapIP Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byChId As Byte, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpszIP As String) As Integer
+	Public Declare Function AO_GetSnmpTrapIP Lib "JetIO6520r.dll" (ByVal Handle As Integer, ByVal byChId As Byte, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpszIP As String) As Integer
 
 	' User define data type
 	Structure I6520_PARAM
@@ -85,7 +85,7 @@ Module JetIOAPI
 	' User define data type
 	Structure JETIO_PASSWORD
 		Dim bEnabled As Byte
-		<VBFixedArray(7)> Dim szPasswd() As Byte
+		<VBFixedArray(7), MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Dim szPasswd() As Byte
 		Sub Initialize()
 			' ReDim(7) gives 8 password bytes, indices 0 to 7. Call Initialize first, because
 			' szPasswd starts as Nothing.

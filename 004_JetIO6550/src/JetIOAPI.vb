@@ -37,7 +37,7 @@ Friend Module JetIOAPI
 		''' The upper bound of 7 gives eight bytes, indexes 0 to 7. Call Initialize first, since the
 		''' array is Nothing until then.
 		''' </summary>
-		<VBFixedArray(7)> Public szPasswd() As Byte
+		<VBFixedArray(7), MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Public szPasswd() As Byte
 		
 		Public Sub Initialize()
 			ReDim szPasswd(7)

@@ -37,13 +37,13 @@ Friend Module JetIO6511API
         "JetIO6511r.dll" ( _
         ByVal hSession As Integer, _
         ByVal byChId As Byte, _
-        ByRef lpszIP As String) As Integer
+        ByVal lpszIP As String) As Integer
 
     Declare Function TC_GetSnmpTrapIP Lib _
         "JetIO6511r.dll" ( _
         ByVal hSession As Integer, _
         ByVal byChId As Byte, _
-        ByRef lpszIP As String) As Integer
+        ByVal lpszIP As String) As Integer
 
     Declare Function TC_ResetSnmpTrap Lib _
         "JetIO6511r.dll" ( _

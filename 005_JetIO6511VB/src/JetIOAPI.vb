@@ -5,7 +5,7 @@ Module JetIOAPI
         ''' VBFixedArray(7) gives an upper bound of 7, so the password field holds 8 bytes, indices
         ''' 0 to 7.
         ''' </summary>
-        <VBFixedArray(7)> Dim szPasswd() As Byte
+        <VBFixedArray(7), MarshalAs(UnmanagedType.ByValArray, SizeConst:=8)> Dim szPasswd() As Byte
         ''' <summary>
         ''' A new JETIO_PASSWORD has szPasswd set to Nothing. Call Initialize before passing it to
         ''' SYS_GetPassword or SYS_SetPassword so the 8-byte array exists.

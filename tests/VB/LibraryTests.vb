@@ -38,4 +38,12 @@ Public Class LibraryTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PasswordStructuresMarshalTheirEightBytesInline()
+        For Each password As Type In {GetType(JetIO6510VB.JetIOAPI.JETIO_PASSWORD), GetType(JetIO6511VB.JetIOAPI.JETIO_PASSWORD),
+                                     GetType(JetIO6512.JetIOAPI.JETIO_PASSWORD), GetType(JetIO6520VB.JetIOAPI.JETIO_PASSWORD), GetType(JetIO6550.JetIOAPI.JETIO_PASSWORD)}
+            Assert.Equal(9, Runtime.InteropServices.Marshal.SizeOf(password))
+        Next
+    End Sub
+
 End Class
