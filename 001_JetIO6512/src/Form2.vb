@@ -64,7 +64,11 @@ Friend Class Form2
 	End Sub
 	
 	Private Sub cmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClose.Click
+		' Unchecking raises chkWatchDog_CheckStateChanged, which disables the watchdog while the
+		' handle is still open.
+		chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
 		JetIOAPI.SYS_Release(mHandle)
+		mHandle = 0
 		
 		' Timer1 ticks on the UI thread, so no tick can run between the release and this line.
 		Timer1.Enabled = False
@@ -74,7 +78,6 @@ Friend Class Form2
 		cmdOpen.Enabled = True
 		txtModulName.Text = ""
 		txtFirVer.Text = ""
-		chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
 		cmoInputRange.SelectedIndex = -1
 		cmoInputRange.Enabled = False
 		chkWatchDog.Enabled = False
@@ -104,8 +107,8 @@ Friend Class Form2
 		Dim WdTimer As Double
 		Dim WdConfig As Byte
 		
-		' Only a single space is rejected; an empty box goes on to SYS_Install.
-		If txtID.Text = " " Then
+		' An empty or all-space box is rejected.
+		If Trim(txtID.Text) = "" Then
 			MsgBox("Please Input IP Address!", MsgBoxStyle.OkOnly & MsgBoxStyle.Information, "System Message")
 		Else
 			
@@ -240,7 +243,11 @@ Friend Class Form2
 
         ' Watch Dog special process
         WdConfig = chkWatchDog.CheckState
-        ' Option Strict Off converts the text implicitly, so text that is not numeric throws here.
+        ' Option Strict Off converts the text implicitly, so text that is not numeric is refused first.
+        If Not IsNumeric(txtWdTimer.Text) Then
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
+            Exit Sub
+        End If
         WdTimer = txtWdTimer.Text
         ' WdConfig is the box state, 1 when checked and 0 when unchecked.
         ret = JetIOAPI.SYS_SetWatchDogConfig(mHandle, WdConfig, WdTimer)
@@ -255,7 +262,7 @@ Friend Class Form2
 	End Sub
 	
     Private Sub Form2_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' mHandle starts at 0, so closing without ever opening skips the release.
+        ' mHandle is 0 before any open and after Close, so the release is skipped then.
         If mHandle > 0 Then
             Call JetIOAPI.SYS_Release(mHandle)
         End If

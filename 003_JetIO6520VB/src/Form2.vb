@@ -61,6 +61,8 @@ Friend Class Form2
 
 
         End If
+        ' A rebuilt list has no selection, so select "immediate change" as on a range change.
+        If cmbOutputRange0.SelectedIndex >= 0 Then cmoSlewRate.SelectedIndex = 0
     End Sub
 
     Private Sub cmbOutputRange0_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbOutputRange0.SelectedIndexChanged
@@ -101,15 +103,19 @@ Friend Class Form2
 
 
         End If
-        ' Any range change resets the slew rate to "immediate change"; the TextChanged handler
-        ' above does not reset it.
+        ' Any range change resets the slew rate to "immediate change", as the TextChanged handler
+        ' above does.
         cmoSlewRate.SelectedIndex = 0
 
     End Sub
 
     Private Sub cmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClose.Click
+        ' Unchecking here fires CheckStateChanged, which disables the watchdog on the device if it
+        ' was checked. This happens before the handle is released below.
+        chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
         If mHandle > 0 Then
             Call SYS_Release(mHandle)
+            mHandle = 0
         End If
 
         Timer1.Enabled = False
@@ -121,9 +127,6 @@ Friend Class Form2
         txtModulName.Text = ""
         txtFirVer.Text = ""
 
-        ' Unchecking here fires CheckStateChanged, which disables the watchdog on the device if it
-        ' was checked. This happens after the handle has been released above.
-        chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
         cmoSlewRate.SelectedIndex = 0
         cmoSlewRate.Enabled = False
         cmbOutputRange0.Enabled = False
@@ -163,9 +166,9 @@ Friend Class Form2
 
         Dim AOConfig(12) As Byte
 
-        ' Only the designer's default single space counts as no address; any other text is passed
-        ' to SYS_Install as it stands.
-        If txtID.Text = " " Then
+        ' An empty or all-space box counts as no address; any other text is passed to SYS_Install
+        ' as it stands.
+        If Trim(txtID.Text) = "" Then
             MsgBox("Please Input IP Address!", 0 + 64, "System Message")
         Else
 
@@ -311,9 +314,12 @@ Friend Class Form2
         Dim dValue As Double
 
         ' A single space means 0. Any other text is converted implicitly, which is allowed under
-        ' Option Strict Off, and raises an exception if it is not numeric.
+        ' Option Strict Off, once it is known to be numeric.
         If txtSetAO0.Text = " " Then
             dValue = 0
+        ElseIf Not IsNumeric(txtSetAO0.Text) Then
+            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            Exit Sub
         Else
             dValue = txtSetAO0.Text
         End If
@@ -328,6 +334,9 @@ Friend Class Form2
 
         If txtSetAO1.Text = " " Then
             dValue = 0
+        ElseIf Not IsNumeric(txtSetAO1.Text) Then
+            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            Exit Sub
         Else
             dValue = txtSetAO1.Text
         End If
@@ -343,6 +352,9 @@ Friend Class Form2
 
         If txtSetAO2.Text = " " Then
             dValue = 0
+        ElseIf Not IsNumeric(txtSetAO2.Text) Then
+            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            Exit Sub
         Else
             dValue = txtSetAO2.Text
         End If
@@ -358,6 +370,9 @@ Friend Class Form2
 
         If txtSetAO3.Text = " " Then
             dValue = 0
+        ElseIf Not IsNumeric(txtSetAO3.Text) Then
+            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            Exit Sub
         Else
             dValue = txtSetAO3.Text
         End If
@@ -391,6 +406,11 @@ Friend Class Form2
     Private Sub cmdUpdate_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdUpdate.Click
 
         Dim index As Byte
+        ' Text typed into a combo that is no entry of its list leaves it with no selection (-1).
+        If cmbOutputRange0.SelectedIndex < 0 Or cmoSlewRate.SelectedIndex < 0 Then
+            MsgBox("Please Select the Output Range and Slew Rate!", 0 + 64, "System Message")
+            Exit Sub
+        End If
         index = cmoSlewRate.SelectedIndex
 
         ' One range and one slew rate from the combos are copied to all four channels. Byte 8 is
@@ -422,14 +442,18 @@ Friend Class Form2
         ' read back in cmdOpen.
         alarmMode = chkWatchDog.CheckState
         ' CDbl raises an exception if the text is not a number, including the designer's default
-        ' single space.
+        ' single space, so such text is refused first.
+        If Not IsNumeric(txtWdTimer.Text) Then
+            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            Exit Sub
+        End If
         wdTime = CDbl(txtWdTimer.Text)
 
         ret = SYS_SetWatchDogConfig(mHandle, alarmMode, wdTime)
 
     End Sub
     Private Sub Form2_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' With the handle at 0, closing before any successful open skips SYS_Release.
+        ' With the handle at 0, closing before any successful open or after Close skips SYS_Release.
         mHandle = 0
 
         cmdUpdate.Enabled = False

@@ -93,18 +93,19 @@ Friend Class DIODialog
 	End Sub
 	
 	Private Sub cmdClose_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClose.Click
+		' If the box was checked, this raises chkWatchDog_CheckStateChanged, which calls
+		' SYS_DisableWatchDog(mHandle). That call comes before SYS_Release below.
+		chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
 		If mHandle <> 0 Then
 			' Polling stops before the handle is released, so no tick reads through it afterwards.
 			TimerDI.Enabled = False
 			SYS_Release(mHandle)
+			mHandle = 0
 		End If
 		cmdClose.Enabled = False
 		cmdOpen.Enabled = True
 		txtModulName.Text = ""
 		txtFirVer.Text = ""
-		' If the box was checked, this raises chkWatchDog_CheckStateChanged, which calls
-		' SYS_DisableWatchDog(mHandle). That call comes after SYS_Release above.
-		chkWatchDog.CheckState = System.Windows.Forms.CheckState.Unchecked
 		txtWdTimer.Enabled = False
 		chkWatchDog.Enabled = False
 		cmdWUpdate.Enabled = False
@@ -135,9 +136,9 @@ Friend Class DIODialog
 		Dim value As Double
 		Dim dio_in(), dio_value As Byte
 		Dim ret As Integer
-		' Only text that is exactly one space is rejected. The designer default, including its
+		' Only empty or all-space text is rejected. The designer default, including its
 		' trailing CR LF, is passed to SYS_Install unchanged.
-		If txtID.Text = " " Then
+		If Trim(txtID.Text) = "" Then
 			MsgBox("Please Input the IP address!", &H0 & &H40, "System Message")
 			Exit Sub
 		End If
@@ -387,7 +388,11 @@ Friend Class DIODialog
 		' CheckState gives 0 for off and 1 for on.
 		mode = chkWatchDog.CheckState
 		' Option Strict Off converts the text implicitly. Text that is not numeric, such as the
-		' designer default " ", throws here.
+		' designer default " ", would throw here, so it is refused first.
+		If Not IsNumeric(txtWdTimer.Text) Then
+			MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
+			Exit Sub
+		End If
 		value = txtWdTimer.Text
 		ret = SYS_SetWatchDogConfig(mHandle, mode, value)
 	End Sub

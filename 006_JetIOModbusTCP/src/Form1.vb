@@ -47,6 +47,7 @@ Friend Class Form1
         ' and in the read and write handlers.
         If (nRet And &HFF) = ERROR_SUCCESS Then
 
+            Handle_Renamed = 0
             MsgBox("Success!Close Ethernet", CDbl(CStr(0) & CStr(MB_ICONINFORMATION + MB_OK)), "System Message")
             ' Disable this command button
             '----------------------------
@@ -78,7 +79,9 @@ Friend Class Form1
         Dim wValue As Short
         Dim nRet, nModID, nOffset As Integer
 
-        ' Empty or non-numeric offset text makes CInt raise an exception before any call is made.
+        ' Empty or non-numeric offset text makes CInt raise an exception before any call is made;
+        ' it is reported in the value box.
+        On Error GoTo IllegalOffset
         nOffset = CInt(Offset.Text)
         txtResponse.Text = ""
 
@@ -110,6 +113,9 @@ Friend Class Form1
         Else
             txtResponse.Text = "Error!(ErrorCode=" & CStr(nRet And &HFF) & ")"
         End If
+        Exit Sub
+IllegalOffset:
+        txtResponse.Text = "Error!Please check Offset!"
     End Sub
 
     '-----------------------------------------------------------------------------------------
@@ -124,6 +130,9 @@ Friend Class Form1
         Dim nIllegal As Byte
 
         nIllegal = 0
+        ' An offset or value that does not convert (empty, not numeric, or a coil value over 255)
+        ' is reported in the value box instead of being written.
+        On Error GoTo IllegalValue
         nOffset = CInt(Offset.Text)
         ' Anything over 10 characters is taken to be a message left by an earlier read or write,
         ' not a number, so it is replaced with "0" before conversion. For example, "Fail to write!
@@ -151,7 +160,9 @@ Friend Class Form1
         ElseIf (nIllegal = 1) Then
             txtResponse.Text = "Fail to write! Read Only!"
         End If
-
+        Exit Sub
+IllegalValue:
+        txtResponse.Text = "Error!Please check Offset and Value!"
     End Sub
 
     '-----------------------------------------------------------------------------------------
@@ -243,6 +254,7 @@ Friend Class Form1
         '-----------------------------------------------------------------------------------------
         If Handle_Renamed Then
             tmpstr = SYS_Release(Handle_Renamed)
+            Handle_Renamed = 0
 
         End If
     End Sub

@@ -80,7 +80,7 @@ public class JetIO6550Tests
     {
         using (var dev = new Device("name=JetIO6550"))
         {
-            Ui.Run(() =>
+            var shown = Ui.Run(() =>
             {
                 var form = Open(dev.Address);
                 var wd = Ui.Get<CheckBox>(form, "WD");
@@ -93,6 +93,8 @@ public class JetIO6550Tests
                 JetIOAPIr.SYS_GetWatchDogConfig(dev.Handle(), out enabled, out timer);
                 Assert.True(enabled);
                 Assert.Equal(3.0, timer);
+                Ui.Get<TextBox>(form, "WDT").Text = "";
+                Ui.Get<Button>(form, "btnUpdate").PerformClick();
 
                 dev.Input("di=0x0003");
                 JetIOAPIr.SYS_WriteDiscreteModuleValues(dev.Handle(), 7, new byte[] { 1 }, 1, 1, false);
@@ -106,12 +108,19 @@ public class JetIO6550Tests
                 Assert.False(Ui.Get<CheckBox>(form, "DO0").Enabled || wd.Checked);
                 Assert.Equal("", Ui.Get<TextBox>(form, "MN").Text);
                 Assert.NotEqual(0u, JetIOAPIr.SYS_Release(handle));
-                Ui.Get<Button>(form, "btnOpen").PerformClick();
+                // A session opened after Close outlives the closing of the window.
+                IntPtr other;
+                Assert.Equal(0u, JetIOAPIr.SYS_Install(out other, dev.Address));
+                Assert.Equal(handle, other);
+                form.Close();
+                Assert.Equal(0u, JetIOAPIr.SYS_Release(other));
+                form = Open(dev.Address);
                 handle = (IntPtr)Ui.Field(form, "mHandle");
-                Assert.True(wd.Checked);
+                Assert.True(Ui.Get<CheckBox>(form, "WD").Checked);
                 form.Close();
                 Assert.NotEqual(0u, JetIOAPIr.SYS_Release(handle));
             });
+            Assert.Equal(new[] { "Please input a number!!" }, shown);
         }
     }
 }

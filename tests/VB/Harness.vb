@@ -118,9 +118,14 @@ Friend Module Ui
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Whether the form's module session is gone: releasing its handle again fails.</summary>
-    Public Function Released(ByVal form As Form) As Boolean
-        Return Modbus.SYS_Release(CInt(Field(form, "mHandle"))) <> 0
+    ''' <summary>The form's module session handle.</summary>
+    Public Function Session(ByVal form As Form) As Integer
+        Return CInt(Field(form, "mHandle"))
+    End Function
+
+    ''' <summary>Whether the session is gone: releasing its handle again fails.</summary>
+    Public Function Released(ByVal session As Integer) As Boolean
+        Return Modbus.SYS_Release(session) <> 0
     End Function
 
     Public Function Field(ByVal target As Object, ByVal name As String) As Object

@@ -94,7 +94,7 @@ Public Class JetIO6512Tests
     <Fact>
     Public Sub J6_WatchdogBoxAndUpdate()
         Using dev As New Device("name=JetIO6512")
-            Ui.Run(Sub()
+            Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
                        form.chkWatchDog.CheckState = CheckState.Checked
                        Assert.Equal(1S, dev.Holding(0))
@@ -105,8 +105,13 @@ Public Class JetIO6512Tests
                        Assert.Equal({1.0, 2.5}, {CDbl(enabled), timer})
                        form.chkWatchDog.CheckState = CheckState.Unchecked
                        Assert.Equal(0S, dev.Holding(0))
+                       form.txtWdTimer.Text = "abc"
+                       form.cmdWUpdate.PerformClick()
+                       JetIO6512.JetIOAPI.SYS_GetWatchDogConfig(dev.Handle(), enabled, timer)
+                       Assert.Equal(2.5, timer)
                        form.Close()
                    End Sub)
+            Assert.Equal({"Please Input a Number!"}, shown)
         End Using
     End Sub
 
@@ -115,15 +120,17 @@ Public Class JetIO6512Tests
         Using dev As New Device("name=JetIO6512", "status=0x01", "ai0=21")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
+                       Dim session As Integer = Ui.Session(form)
                        form.cmdClose.PerformClick()
                        Assert.True(form.cmdOpen.Enabled)
                        Assert.False(form.cmdClose.Enabled OrElse form.Check1.Enabled OrElse form.Timer1.Enabled)
                        Assert.Equal("", form.txtModulName.Text)
-                       Assert.True(Ui.Released(form))
+                       Assert.True(Ui.Released(session))
                        form.cmdOpen.PerformClick()
-                       Assert.Equal(0, JetIO6512.JetIO6512API.RTD_GetAI(CInt(Ui.Field(form, "mHandle")), 0, 0.0))
+                       session = Ui.Session(form)
+                       Assert.Equal(0, JetIO6512.JetIO6512API.RTD_GetAI(session, 0, 0.0))
                        form.Close()
-                       Assert.True(Ui.Released(form))
+                       Assert.True(Ui.Released(session))
                    End Sub)
         End Using
     End Sub

@@ -32,7 +32,7 @@ Public Class JetIO6520VBTests
     <Fact>
     Public Sub J9_OutputRangeRebuildsTheSlewRateList()
         Using dev As New Device("name=JetIO6520")
-            Ui.Run(Sub()
+            Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
                        form.cmoSlewRate.SelectedIndex = 4
                        form.cmbOutputRange0.SelectedIndex = 1
@@ -42,8 +42,17 @@ Public Class JetIO6520VBTests
                        Assert.Equal("immediate change 0.0625 0.125 0.25 0.5 1.0 2.0 4.0 8.0 16.0 32.0 64.0", Slews(form))
                        form.cmbOutputRange0.SelectedIndex = 2
                        Assert.Equal("0.125", form.cmoSlewRate.Items(1))
+                       form.cmoSlewRate.SelectedIndex = 4
+                       form.cmbOutputRange0.Text = "0~20"
+                       form.cmdUpdate.PerformClick()
+                       form.cmbOutputRange0.SelectedIndex = -1
+                       form.cmdUpdate.PerformClick()
                        form.Close()
                    End Sub)
+            Assert.Equal({"Please Select the Output Range and Slew Rate!"}, shown)
+            Dim config(12) As Byte
+            Assert.Equal(0, AO_GetConfig(dev.Handle(), config(0)))
+            Assert.Equal({2, 0}, {CInt(config(0)), CInt(config(4))})
         End Using
     End Sub
 
@@ -51,16 +60,19 @@ Public Class JetIO6520VBTests
     Public Sub J10_SetAOOutputsTheBoxValueAndTheReadbackShowsIt()
         Using dev As New Device("name=JetIO6520")
             AO_SetAO(dev.Handle(), 2, 7.0)
-            Ui.Run(Sub()
+            Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
                        form.txtSetAO1.Text = "3.5"
                        form.cmdSetAO1.PerformClick()
                        form.txtSetAO2.Text = " "
                        form.cmdSetAO2.PerformClick()
+                       form.txtSetAO1.Text = "abc"
+                       form.cmdSetAO1.PerformClick()
                        Ui.Tick(form.Timer1)
                        Assert.Equal({"0", "3.5", "0", "0"}, {form.txtAO0.Text, form.txtAO1.Text, form.txtAO2.Text, form.txtAO3.Text})
                        form.Close()
                    End Sub)
+            Assert.Equal({"Please Input a Number!"}, shown)
         End Using
     End Sub
 
@@ -99,7 +111,7 @@ Public Class JetIO6520VBTests
     <Fact>
     Public Sub J13_WatchdogCloseAndWindowClose()
         Using dev As New Device("name=JetIO6520")
-            Ui.Run(Sub()
+            Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
                        form.chkWatchDog.CheckState = CheckState.Checked
                        Assert.Equal(1S, dev.Holding(0))
@@ -108,14 +120,25 @@ Public Class JetIO6520VBTests
                        Dim enabled As Byte, timer As Double
                        SYS_GetWatchDogConfig(dev.Handle(), enabled, timer)
                        Assert.Equal(1.5, timer)
+                       form.txtWdTimer.Text = ""
+                       form.cmdWUpdate.PerformClick()
+                       Dim session As Integer = Ui.Session(form)
                        form.cmdClose.PerformClick()
                        Assert.True(form.cmdOpen.Enabled)
                        Assert.False(form.cmdClose.Enabled OrElse form.cmdSetAO0.Enabled OrElse form.Timer1.Enabled)
-                       Assert.True(Ui.Released(form))
-                       form.cmdOpen.PerformClick()
+                       Assert.True(Ui.Released(session))
+                       ' A session opened after Close outlives the closing of the window.
+                       Dim other As Integer
+                       Assert.Equal(0, SYS_Install(other, dev.Address))
+                       Assert.Equal(session, other)
                        form.Close()
-                       Assert.True(Ui.Released(form))
+                       Assert.Equal(0, SYS_Release(other))
+                       form = Ui.Open(Of Form2)(dev.Address)
+                       session = Ui.Session(form)
+                       form.Close()
+                       Assert.True(Ui.Released(session))
                    End Sub)
+            Assert.Equal({"Please Input a Number!"}, shown)
         End Using
     End Sub
 

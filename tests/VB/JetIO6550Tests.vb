@@ -75,15 +75,19 @@ Public Class JetIO6550Tests
                                                       Dim enabled As Byte, timer As Double
                                                       SYS_GetWatchDogConfig(dev.Handle(), enabled, timer)
                                                       Assert.Equal({1.0, 4.0}, {CDbl(enabled), timer})
+                                                      form.txtWdTimer.Text = ""
+                                                      form.cmdWUpdate.PerformClick()
                                                       form.chkWatchDog.CheckState = CheckState.Unchecked
                                                       Assert.Equal(0S, dev.Holding(0))
+                                                      Dim session As Integer = Ui.Session(form)
                                                       form.cmdClose.PerformClick()
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       Assert.False(form.cmdClose.Enabled OrElse form.CheckDO0.Enabled OrElse form.TimerDI.Enabled)
-                                                      Assert.True(Ui.Released(form))
+                                                      Assert.True(Ui.Released(session))
                                                       form.cmdOpen.PerformClick()
+                                                      session = Ui.Session(form)
                                                       form.Close()
-                                                      Assert.True(Ui.Released(form))
+                                                      Assert.True(Ui.Released(session))
                                                       form = New DIODialog()
                                                       form.Show()
                                                       form.txtID.Text = " "
@@ -91,7 +95,7 @@ Public Class JetIO6550Tests
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       form.Close()
                                                   End Sub)
-            Assert.Equal({"Please Input the IP address!"}, shown)
+            Assert.Equal({"Please Input a Number!", "Please Input the IP address!"}, shown)
         End Using
     End Sub
 

@@ -19,14 +19,20 @@ Public Class JetIOModbusTCPTests
             Dim shown As List(Of String) = Ui.Run(Sub()
                                                       Dim form As Form1 = Ui.Open(Of Form1)(address, "IPAddress")
                                                       Assert.True(form.cmdRead.Enabled AndAlso form.cmdClose.Enabled AndAlso Not form.cmdOpen.Enabled)
+                                                      Dim session As Integer = form.Handle_Renamed
                                                       form.cmdClose.PerformClick()
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       Assert.False(form.cmdRead.Enabled OrElse form.cmdWrite.Enabled)
+                                                      ' A session opened after Close outlives the closing of the window.
+                                                      Dim other As Integer
+                                                      Assert.Equal(0, JetIOAPI.SYS_Install(other, address))
+                                                      Assert.Equal(session, other)
                                                       dev.Dispose()
                                                       form.cmdOpen.PerformClick()
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       Assert.False(form.cmdRead.Enabled)
                                                       form.Close()
+                                                      Assert.Equal(0, JetIOAPI.SYS_Release(other))
                                                   End Sub)
             Assert.Equal({"Success!Open Ethernet", "Success!Close Ethernet", "Incorrect!Please check IP Address!!"}, shown)
         End Using
@@ -61,6 +67,13 @@ Public Class JetIOModbusTCPTests
                        Assert.Equal("Fail to write! Read Only!", Command(form, form.cmdWrite, 3, 0, "1"))
                        Assert.Equal("Error!(ErrorCode=2)", Command(form, form.cmdWrite, 0, 100, "1"))
                        Assert.Equal("Error!(ErrorCode=2)", Command(form, form.cmdRead, 2, 1000))
+                       Assert.Equal("Error!Please check Offset and Value!", Command(form, form.cmdWrite, 0, 6, "300"))
+                       Assert.Equal("Error!Please check Offset and Value!", Command(form, form.cmdWrite, 2, 2, "abc"))
+                       Assert.Equal(&H20, dev.Coils())
+                       Assert.Equal("123", Command(form, form.cmdRead, 2, 2))
+                       form.Offset.Text = ""
+                       form.cmdRead.PerformClick()
+                       Assert.Equal("Error!Please check Offset!", form.txtResponse.Text)
                        form.Close()
                    End Sub)
         End Using

@@ -113,6 +113,7 @@ namespace JetIO6550
             timer1.Enabled = false;
             btnClose.Enabled = false;
             JetIOSDK.JetIOAPIr.SYS_Release(mHandle);
+            mHandle = IntPtr.Zero;
 
             WD.Checked = false;
             WD.Enabled = false;
@@ -164,9 +165,15 @@ namespace JetIO6550
 
         private void btnUpdate_Click(object sender, EventArgs e)
         {
-            // Convert.ToSingle reads the text using the current culture. It throws on empty or
-            // non-numeric text.
-            JetIOSDK.JetIOAPIr.SYS_SetWatchDogConfig(mHandle, WD.Checked, Convert.ToSingle(WDT.Text));
+            // float.TryParse reads the text using the current culture. Empty or non-numeric text is
+            // refused.
+            float time;
+            if (!float.TryParse(WDT.Text, out time))
+            {
+                MessageBox.Show("Please input a number!!");
+                return;
+            }
+            JetIOSDK.JetIOAPIr.SYS_SetWatchDogConfig(mHandle, WD.Checked, time);
         }
 
         private void DO0_Click(object sender, EventArgs e)
@@ -260,7 +267,7 @@ namespace JetIO6550
 
         private void Form1_FormClosed(object sender, FormClosedEventArgs e)
         {
-            // A handle of zero or less is not released.
+            // A handle of zero or less, as before Open and after Close, is not released.
             if (mHandle.ToInt32() > 0)
             {
                 JetIOSDK.JetIOAPIr.SYS_Release(mHandle);
