@@ -23,7 +23,7 @@ Module JetIO6512API
     Public Declare Function RTD_SetAlarmInfo Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByRef pAlarmInfo As I6512_ALARM_INFO) As Int32
 
     Public Declare Function RTD_SetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByVal dblHiVal As Double, ByVal dblLoVal As Double, ByVal byLimitsMask As Byte) As Int32
-    Public Declare Function RTD_GetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByRef pdblHiVal As Double, ByRef byrefpdblLoVal As Double) As Int32
+    Public Declare Function RTD_GetAlarmLimits Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byChId As Byte, ByRef pdblHiVal As Double, ByRef pdblLoVal As Double) As Int32
 
     Public Declare Function RTD_SetSnmpTrapCount Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByVal byCount As Byte) As Int32
     Public Declare Function RTD_GetSnmpTrapCount Lib "JetIO6512r.dll" (ByVal hSession As Int32, ByRef pbyCount As Byte) As Int32

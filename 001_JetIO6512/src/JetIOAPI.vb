@@ -36,7 +36,7 @@ Module JetIOAPI
     ''' VBByRefStr lets the native side write into the caller's string, so pass one at least nSize
     ''' characters long, such as Space(nSize).
     ''' </summary>
-    Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Int32, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszFirmwareVersion As String, ByVal nSize As Int32) As Int32
+    Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Int32, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszModuleName As String, ByVal nSize As Int32) As Int32
     Public Declare Function SYS_GetModuleFirmware Lib "JetIOAPIr.dll" (ByVal Handle As Int32, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszFirmwareVersion As String, ByVal nSize As Int32) As Int32
     Public Declare Function SYS_GetResetStatus Lib "JetIOAPIr.dll" (ByVal Handle As Int32, ByRef pwVal As Int16) As Int32
     ''' <summary>

@@ -116,10 +116,10 @@ Module JetIOAPI
     ' ======================================================================
     ' Parameters
     '   hHandle    - [in] Session handle
-    '   pszFirmwareVersion    - [in] String to receive the name of the module
+    '   pszModuleName    - [in] String to receive the name of the module
     '   nSize      - [in] Size of the string
     ' ======================================================================
-    Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByVal pszFirmwareVersion As String, ByVal nSize As Integer) As Integer
+    Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByVal pszModuleName As String, ByVal nSize As Integer) As Integer
 
     ' ======================================================================
     ' SYS_GetModuleFirmware - Retrieves the firmware name for the module

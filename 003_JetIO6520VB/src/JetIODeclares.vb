@@ -64,7 +64,7 @@ Module JetIOAPI
 	''' VBByRefStr lets the native side write into the string, so pass a string already nSize
 	''' characters long, for example 32 spaces with nSize 32.
 	''' </summary>
-	Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszFirmwareVersion As String, ByVal nSize As Integer) As Integer
+	Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszModuleName As String, ByVal nSize As Integer) As Integer
 
 	Public Declare Function SYS_GetModuleFirmware Lib "JetIOAPIr.dll" (ByVal Handle As Integer, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef pszFirmwareVersion As String, ByVal nSize As Integer) As Integer
 

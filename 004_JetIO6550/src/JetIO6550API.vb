@@ -95,13 +95,13 @@ Friend Module JetIO6550API
 	Public Declare Function DIO_SetPulseFreq Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByVal byChId As Byte, ByVal nType As Integer, ByVal dwFreq As Integer) As Integer
 	
 	Public Declare Function DIO_SetSnmpTrapCount Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByVal byChId As Byte) As Integer
-	Public Declare Function DIO_GetSnmpTrapCount Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByRef ptPulseInfo As Byte) As Integer
+	Public Declare Function DIO_GetSnmpTrapCount Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByRef pbyCount As Byte) As Integer
 	Public Declare Function DIO_SetSnmpTrapIP Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByVal byChId As Byte, ByVal lpszIP As String) As Integer
 	Public Declare Function DIO_GetSnmpTrapIP Lib "JetIO6550r.dll" (ByVal HANDLE As Integer, ByVal byChId As Byte, ByVal lpszIP As String) As Integer
 	Public Declare Function DIO_ResetSnmpTrap Lib "JetIO6550r.dll" (ByVal HANDLE As Integer) As Integer
 	
-	Public Declare Function DIO_SetSnmpTrapIpHelper Lib "JetIO6550r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String, ByVal p3 As Short) As Integer
-	Public Declare Function DIO_GetSnmpTrapIpHelper Lib "JetIO6550r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String, ByVal p3 As Short) As Integer
+	Public Declare Function DIO_SetSnmpTrapIpHelper Lib "JetIO6550r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String, ByVal nOffset As Short) As Integer
+	Public Declare Function DIO_GetSnmpTrapIpHelper Lib "JetIO6550r.dll" (ByVal hSession As Integer, ByVal byChId As Byte, ByVal lpszIP As String, ByVal nOffset As Short) As Integer
 	
 	Public Declare Function DIO_SetSafetyDO Lib "JetIO6550r.dll" (ByVal hSession As Integer) As Integer
 	Public Declare Function DIO_SetPowerOnDO Lib "JetIO6550r.dll" (ByVal hSession As Integer) As Integer

@@ -21,7 +21,7 @@ Friend Module JetIOAPI
 	''' The caller supplies the buffer. Pass a string already nSize characters long, for example 32
 	''' spaces with nSize 32. Declare marshals it as ANSI.
 	''' </summary>
-	Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByVal pszFirmwareVersion As String, ByVal nSize As Integer) As Integer
+	Public Declare Function SYS_GetModuleName Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByVal pszModuleName As String, ByVal nSize As Integer) As Integer
 	Public Declare Function SYS_GetModuleFirmware Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByVal pszFirmwareVersion As String, ByVal nSize As Integer) As Integer
 	Public Declare Function SYS_GetResetStatus Lib "JetIOAPIr.dll" (ByVal Handle As Integer, ByRef pwVal As Short) As Integer
 	Public Declare Function SYS_ReadDiscreteModuleValues Lib "JetIOAPIr.dll" (ByVal hSession As Integer, ByVal byType As Byte, ByVal nAddr As Integer, ByRef pcbData As Byte, ByVal cbSize As Integer, ByVal bitCount As Integer) As Integer

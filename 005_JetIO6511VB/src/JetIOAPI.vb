@@ -76,7 +76,7 @@ Module JetIOAPI
     Declare Function SYS_GetModuleName Lib _
         "JetIOAPIr.dll" ( _
         ByVal Handle As Integer, _
-        ByVal pszFirmwareVersion As String, _
+        ByVal pszModuleName As String, _
         ByVal nSize As Integer) As Integer
 
     ''' <summary>

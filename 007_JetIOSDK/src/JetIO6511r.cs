@@ -13,11 +13,8 @@ namespace JetIOSDK
     {
         [DllImport("JetIO6511r.dll")]
         public static extern uint TC_GetCJCValue(IntPtr hSession, out double pdblVoltage);
-        /// <summary>
-        /// The parameter name is misleading: the offset is passed as a double.
-        /// </summary>
         [DllImport("JetIO6511r.dll")]
-        public static extern uint TC_SetCJCOffset(IntPtr hSession, double pbyStatus);
+        public static extern uint TC_SetCJCOffset(IntPtr hSession, double dbOffset);
         [DllImport("JetIO6511r.dll")]
         public static extern uint TC_CalibrateCJC(IntPtr hSession);
         [DllImport("JetIO6511r.dll")]
