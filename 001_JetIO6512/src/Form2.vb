@@ -98,18 +98,14 @@ Friend Class Form2
 		Dim ret As Integer
 		Dim oneReal As Double
 		Dim ch0 As Byte
-		Dim ch1 As Byte
-		Dim ch2 As Byte
-		Dim ch3 As Byte
 		Dim gain As Byte
-		Dim func As Short
 		Dim ia As Object
 		Dim WdTimer As Double
 		Dim WdConfig As Byte
 		
 		' An empty or all-space box is rejected.
 		If Trim(txtID.Text) = "" Then
-			MsgBox("Please Input IP Address!", MsgBoxStyle.OkOnly & MsgBoxStyle.Information, "System Message")
+			MsgBox("Please Input IP Address!", MsgBoxStyle.Information, "System Message")
 		Else
 			
 			ia = txtID.Text
@@ -121,7 +117,7 @@ Friend Class Form2
 			' Only the low four bits of the install result are treated as an error code, so &H10
 			' counts as success.
 			If ret <> 0 Then
-				MsgBox("Function SYS_Install returns error code:" & Hex(ret), 0, "System Message")
+				MsgBox("Function SYS_Install returns error code:" & Hex(ret), MsgBoxStyle.OkOnly, "System Message")
 				Exit Sub
 			End If
 			' display module name

@@ -169,7 +169,7 @@ Friend Class Form2
         ' An empty or all-space box counts as no address; any other text is passed to SYS_Install
         ' as it stands.
         If Trim(txtID.Text) = "" Then
-            MsgBox("Please Input IP Address!", 0 + 64, "System Message")
+            MsgBox("Please Input IP Address!", MsgBoxStyle.Information, "System Message")
         Else
 
             strName = txtID.Text
@@ -181,7 +181,7 @@ Friend Class Form2
 
             If ret <> 0 Then
                 'Open device fail.
-                MsgBox("Function SYS_Install returns error code:" & Hex(ret), 0, "System Message")
+                MsgBox("Function SYS_Install returns error code:" & Hex(ret), MsgBoxStyle.OkOnly, "System Message")
                 Exit Sub
             End If
 
@@ -318,7 +318,7 @@ Friend Class Form2
         If txtSetAO0.Text = " " Then
             dValue = 0
         ElseIf Not IsNumeric(txtSetAO0.Text) Then
-            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         Else
             dValue = txtSetAO0.Text
@@ -335,7 +335,7 @@ Friend Class Form2
         If txtSetAO1.Text = " " Then
             dValue = 0
         ElseIf Not IsNumeric(txtSetAO1.Text) Then
-            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         Else
             dValue = txtSetAO1.Text
@@ -353,7 +353,7 @@ Friend Class Form2
         If txtSetAO2.Text = " " Then
             dValue = 0
         ElseIf Not IsNumeric(txtSetAO2.Text) Then
-            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         Else
             dValue = txtSetAO2.Text
@@ -371,7 +371,7 @@ Friend Class Form2
         If txtSetAO3.Text = " " Then
             dValue = 0
         ElseIf Not IsNumeric(txtSetAO3.Text) Then
-            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         Else
             dValue = txtSetAO3.Text
@@ -408,7 +408,7 @@ Friend Class Form2
         Dim index As Byte
         ' Text typed into a combo that is no entry of its list leaves it with no selection (-1).
         If cmbOutputRange0.SelectedIndex < 0 Or cmoSlewRate.SelectedIndex < 0 Then
-            MsgBox("Please Select the Output Range and Slew Rate!", 0 + 64, "System Message")
+            MsgBox("Please Select the Output Range and Slew Rate!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         End If
         index = cmoSlewRate.SelectedIndex
@@ -444,7 +444,7 @@ Friend Class Form2
         ' CDbl raises an exception if the text is not a number, including the designer's default
         ' single space, so such text is refused first.
         If Not IsNumeric(txtWdTimer.Text) Then
-            MsgBox("Please Input a Number!", 0 + 64, "System Message")
+            MsgBox("Please Input a Number!", MsgBoxStyle.Information, "System Message")
             Exit Sub
         End If
         wdTime = CDbl(txtWdTimer.Text)

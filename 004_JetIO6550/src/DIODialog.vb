@@ -139,7 +139,7 @@ Friend Class DIODialog
 		' Only empty or all-space text is rejected. The designer default, including its
 		' trailing CR LF, is passed to SYS_Install unchanged.
 		If Trim(txtID.Text) = "" Then
-			MsgBox("Please Input the IP address!", &H0 & &H40, "System Message")
+			MsgBox("Please Input the IP address!", MsgBoxStyle.Information, "System Message")
 			Exit Sub
 		End If
 

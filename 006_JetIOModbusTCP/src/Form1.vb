@@ -48,7 +48,7 @@ Friend Class Form1
         If (nRet And &HFF) = ERROR_SUCCESS Then
 
             Handle_Renamed = 0
-            MsgBox("Success!Close Ethernet", CDbl(CStr(0) & CStr(MB_ICONINFORMATION + MB_OK)), "System Message")
+            MsgBox("Success!Close Ethernet", MB_ICONINFORMATION + MB_OK, "System Message")
             ' Disable this command button
             '----------------------------
             cmdOpen.Enabled = True
@@ -63,7 +63,7 @@ Friend Class Form1
             txtTimeOut.Enabled = False
             txtRetry.Enabled = False
         Else
-            MsgBox("Incorrect!Please check IP Address!!", CDbl(CStr(0) & CStr(MB_ICONSTOP + MB_OK)), "System Message")
+            MsgBox("Incorrect!Please check IP Address!!", MB_ICONSTOP + MB_OK, "System Message")
         End If
     End Sub
 
@@ -182,7 +182,7 @@ IllegalValue:
         '-----------
         If (nRet And &HFF) = ERROR_SUCCESS Then
 
-            MsgBox("Success!Open Ethernet", CDbl(CStr(0) & CStr(MB_ICONINFORMATION + MB_OK)), "System Message")
+            MsgBox("Success!Open Ethernet", MB_ICONINFORMATION + MB_OK, "System Message")
             ' Disable this command button
             '----------------------------
             cmdOpen.Enabled = False
@@ -190,7 +190,7 @@ IllegalValue:
             cmdRead.Enabled = True
             cmdWrite.Enabled = True
         Else
-            MsgBox("Incorrect!Please check IP Address!!", CDbl(CStr(0) & CStr(MB_ICONSTOP + MB_OK)), "System Message")
+            MsgBox("Incorrect!Please check IP Address!!", MB_ICONSTOP + MB_OK, "System Message")
             ' On failure the input fields stay disabled, so they are enabled only after a
             ' successful open.
             Exit Sub
@@ -248,12 +248,11 @@ IllegalValue:
 
     Private Sub Form1_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
-        Dim tmpstr As Integer
         ' if the form is being closed by user command, instead of program closure or because the
         ' user might been closed the form before then the system might become unstable and crash.
         '-----------------------------------------------------------------------------------------
         If Handle_Renamed Then
-            tmpstr = SYS_Release(Handle_Renamed)
+            SYS_Release(Handle_Renamed)
             Handle_Renamed = 0
 
         End If
