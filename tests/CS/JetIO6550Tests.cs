@@ -26,7 +26,7 @@ public class JetIO6550Tests
     }
 
     [Fact]
-    public void J21_OpenShowsTheModuleOrTheRefusal()
+    public void OpenShowsTheModuleOrTheRefusal()
     {
         using (var dev = new Device("name=JetIO6550", "fw=3.01", "di=0x2581"))
         {
@@ -55,7 +55,7 @@ public class JetIO6550Tests
     }
 
     [Fact]
-    public void J22_DOClicksSwitchOutputsAndSetSSetPStorePatterns()
+    public void DOClicksSwitchOutputsAndSetSSetPStorePatterns()
     {
         using (var dev = new Device("name=JetIO6550"))
         {
@@ -76,7 +76,7 @@ public class JetIO6550Tests
     }
 
     [Fact]
-    public void J23_WatchdogPollingCloseAndWindowClose()
+    public void WatchdogPollingCloseAndWindowClose()
     {
         using (var dev = new Device("name=JetIO6550"))
         {

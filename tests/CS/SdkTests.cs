@@ -6,7 +6,7 @@ using Xunit;
 public class SdkTests
 {
     [Fact]
-    public void J26_JetIO6511rAndJetIO6520rWorkTheModules()
+    public void JetIO6511rAndJetIO6520rWorkTheModules()
     {
         using (var tc = new Device("name=JetIO6511", "status=0x04", "ai2=150", "cjc=-2"))
         using (var ao = new Device("name=JetIO6520"))

@@ -5,7 +5,7 @@ Imports JetIO6512
 Public Class JetIO6512Tests
 
     <Fact>
-    Public Sub J1_OpenShowsTheModule()
+    Public Sub OpenShowsTheModule()
         Using dev As New Device("name=JetIO6512", "fw=1.02", "range=0x23", "status=0x05", "ai0=21", "ai2=-3")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -25,7 +25,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J2_OpenRefusedLeavesTheFormClosed()
+    Public Sub OpenRefusedLeavesTheFormClosed()
         Using dev As New Device("name=JetIO6512")
             Dim port As String = dev.Address
             dev.Dispose()
@@ -48,7 +48,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J3_ChannelBoxesWriteTheChannelStatus()
+    Public Sub ChannelBoxesWriteTheChannelStatus()
         Using dev As New Device("name=JetIO6512", "status=0x01", "ai0=21", "ai1=22")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -63,7 +63,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J4_PollingFollowsTheInputsOfEnabledChannels()
+    Public Sub PollingFollowsTheInputsOfEnabledChannels()
         Using dev As New Device("name=JetIO6512", "status=0x09", "ai0=21", "ai1=22", "ai3=24")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -78,7 +78,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J5_UpdateWritesTheChosenRangeAsItsGainCode()
+    Public Sub UpdateWritesTheChosenRangeAsItsGainCode()
         Using dev As New Device("name=JetIO6512", "range=0x20")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -92,7 +92,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J6_WatchdogBoxAndUpdate()
+    Public Sub WatchdogBoxAndUpdate()
         Using dev As New Device("name=JetIO6512")
             Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -116,7 +116,7 @@ Public Class JetIO6512Tests
     End Sub
 
     <Fact>
-    Public Sub J7_CloseAndWindowCloseReleaseTheModule()
+    Public Sub CloseAndWindowCloseReleaseTheModule()
         Using dev As New Device("name=JetIO6512", "status=0x01", "ai0=21")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)

@@ -9,7 +9,7 @@ Public Class JetIO6520VBTests
     End Function
 
     <Fact>
-    Public Sub J8_OpenShowsOutputsAndConfig()
+    Public Sub OpenShowsOutputsAndConfig()
         Using dev As New Device("name=JetIO6520", "fw=2.10")
             Dim config() As Byte = {1, 1, 1, 1, 5, 5, 5, 5, 3, 0, 0, 0, 0}
             Assert.Equal(0, AO_SetConfig(dev.Handle(), config(0)))
@@ -30,7 +30,7 @@ Public Class JetIO6520VBTests
     End Sub
 
     <Fact>
-    Public Sub J9_OutputRangeRebuildsTheSlewRateList()
+    Public Sub OutputRangeRebuildsTheSlewRateList()
         Using dev As New Device("name=JetIO6520")
             Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -57,7 +57,7 @@ Public Class JetIO6520VBTests
     End Sub
 
     <Fact>
-    Public Sub J10_SetAOOutputsTheBoxValueAndTheReadbackShowsIt()
+    Public Sub SetAOOutputsTheBoxValueAndTheReadbackShowsIt()
         Using dev As New Device("name=JetIO6520")
             AO_SetAO(dev.Handle(), 2, 7.0)
             Dim shown As List(Of String) = Ui.Run(Sub()
@@ -77,7 +77,7 @@ Public Class JetIO6520VBTests
     End Sub
 
     <Fact>
-    Public Sub J11_SetPowerStoresThePresentOutput()
+    Public Sub SetPowerStoresThePresentOutput()
         Using dev As New Device("name=JetIO6520")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -93,7 +93,7 @@ Public Class JetIO6520VBTests
     End Sub
 
     <Fact>
-    Public Sub J12_UpdateWritesRangeAndSlewRateToAllChannels()
+    Public Sub UpdateWritesRangeAndSlewRateToAllChannels()
         Using dev As New Device("name=JetIO6520")
             Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)
@@ -109,7 +109,7 @@ Public Class JetIO6520VBTests
     End Sub
 
     <Fact>
-    Public Sub J13_WatchdogCloseAndWindowClose()
+    Public Sub WatchdogCloseAndWindowClose()
         Using dev As New Device("name=JetIO6520")
             Dim shown As List(Of String) = Ui.Run(Sub()
                        Dim form As Form2 = Ui.Open(Of Form2)(dev.Address)

@@ -14,7 +14,7 @@ Public Class JetIO6550Tests
     End Function
 
     <Fact>
-    Public Sub J14_OpenShowsTheInputsAndOutputs()
+    Public Sub OpenShowsTheInputsAndOutputs()
         Using dev As New Device("name=JetIO6550", "fw=3.01", "di=0x2581")
             Dim outputs As Byte = &H82
             SYS_WriteDiscreteModuleValues(dev.Handle(), 0, outputs, 1, 8, 0)
@@ -32,7 +32,7 @@ Public Class JetIO6550Tests
     End Sub
 
     <Fact>
-    Public Sub J15_DOBoxesSwitchTheOutputs()
+    Public Sub DOBoxesSwitchTheOutputs()
         Using dev As New Device("name=JetIO6550")
             Ui.Run(Sub()
                        Dim form As DIODialog = Ui.Open(Of DIODialog)(dev.Address)
@@ -47,7 +47,7 @@ Public Class JetIO6550Tests
     End Sub
 
     <Fact>
-    Public Sub J16_SetPowerOnAndSafetyStoreThePresentOutputs()
+    Public Sub SetPowerOnAndSafetyStoreThePresentOutputs()
         Using dev As New Device("name=JetIO6550")
             Ui.Run(Sub()
                        Dim form As DIODialog = Ui.Open(Of DIODialog)(dev.Address)
@@ -62,7 +62,7 @@ Public Class JetIO6550Tests
     End Sub
 
     <Fact>
-    Public Sub J17_PollingWatchdogCloseAndRefusal()
+    Public Sub PollingWatchdogCloseAndRefusal()
         Using dev As New Device("name=JetIO6550", "di=0x0001")
             Dim shown As List(Of String) = Ui.Run(Sub()
                                                       Dim form As DIODialog = Ui.Open(Of DIODialog)(dev.Address)

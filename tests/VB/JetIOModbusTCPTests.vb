@@ -13,7 +13,7 @@ Public Class JetIOModbusTCPTests
     End Function
 
     <Fact>
-    Public Sub J18_OpenAndCloseWithTheirMessages()
+    Public Sub OpenAndCloseWithTheirMessages()
         Using dev As New Device("name=JetIO6550")
             Dim address As String = dev.Address
             Dim shown As List(Of String) = Ui.Run(Sub()
@@ -39,7 +39,7 @@ Public Class JetIOModbusTCPTests
     End Sub
 
     <Fact>
-    Public Sub J19_ReadEachTableAtAnOffset()
+    Public Sub ReadEachTableAtAnOffset()
         Using dev As New Device("name=JetIO6512", "range=0x24", "di=0x0004", "ai0=21", "ai1=-5")
             Dim outputs As Byte = &H8
             JetIOAPI.SYS_WriteDiscreteModuleValues(dev.Handle(), 0, outputs, 1, 8, 0)
@@ -55,7 +55,7 @@ Public Class JetIOModbusTCPTests
     End Sub
 
     <Fact>
-    Public Sub J20_WriteCoilsAndHoldingRegistersOnly()
+    Public Sub WriteCoilsAndHoldingRegistersOnly()
         Using dev As New Device("name=JetIO6550")
             Ui.Run(Sub()
                        Dim form As Form1 = Ui.Open(Of Form1)(dev.Address, "IPAddress")

@@ -2,7 +2,7 @@
 Public Class LibraryTests
 
     <Fact>
-    Public Sub J24_JetIO6510DeclarationsReadTheModule()
+    Public Sub JetIO6510DeclarationsReadTheModule()
         Using dev As New Device("name=JetIO6510", "status=0x06", "range=0x09", "ai1=11", "ai2=-12")
             Dim handle As Integer
             Assert.Equal(0, JetIO6510VB.JetIOAPI.SYS_Install(handle, dev.Address))
@@ -21,7 +21,7 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
-    Public Sub J25_JetIO6511DeclarationsReadTheModule()
+    Public Sub JetIO6511DeclarationsReadTheModule()
         Using dev As New Device("name=JetIO6511", "status=0x01", "ai0=300", "cjc=25")
             Dim handle As Integer
             Assert.Equal(0, JetIO6511VB.JetIOAPI.SYS_Install(handle, dev.Address))
