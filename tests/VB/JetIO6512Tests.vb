@@ -29,18 +29,14 @@ Public Class JetIO6512Tests
         Using dev As New Device("name=JetIO6512")
             Dim port As String = dev.Address
             dev.Dispose()
-            Dim form As Form2 = Nothing
             Dim shown As List(Of String) = Ui.Run(Sub()
-                                                      form = New Form2()
-                                                      form.Show()
-                                                      form.txtID.Text = " "
-                                                      form.cmdOpen.PerformClick()
+                                                      Dim form As Form2 = Ui.Open(Of Form2)(" ")
                                                       form.txtID.Text = port
                                                       form.cmdOpen.PerformClick()
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       Assert.False(form.cmdClose.Enabled)
                                                       Assert.Equal("", form.txtModulName.Text.Trim())
-                                                      Assert.Equal(0, CInt(Ui.Field(form, "mHandle")))
+                                                      Assert.Equal(0, Ui.Session(form))
                                                       form.Close()
                                                   End Sub)
             Assert.Equal({"Please Input IP Address!", "Function SYS_Install returns error code:F"}, shown)

@@ -88,10 +88,7 @@ Public Class JetIO6550Tests
                                                       session = Ui.Session(form)
                                                       form.Close()
                                                       Assert.True(Ui.Released(session))
-                                                      form = New DIODialog()
-                                                      form.Show()
-                                                      form.txtID.Text = " "
-                                                      form.cmdOpen.PerformClick()
+                                                      form = Ui.Open(Of DIODialog)(" ")
                                                       Assert.True(form.cmdOpen.Enabled)
                                                       form.Close()
                                                   End Sub)
